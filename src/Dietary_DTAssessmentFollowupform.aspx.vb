@@ -125,8 +125,8 @@ Partial Public Class Dietary_DTAssessmentFollowupform
 
             _genFun.ConvertToDate(txtdatetime.Value.Trim(), datetime, "dd/MM/yyyy hh:mm tt")
             dtoSave.DFDDATETIME = datetime
-            dtoSave.DFCDIETPRESC = CType(FindControl("txtDietPrescribed"), HtmlTextArea).Value.Trim.Replace("'", "''")
-            dtoSave.DFCDIETINTAKE = CType(FindControl("txtDietIntake"), HtmlTextArea).Value.Trim.Replace("'", "''")
+            dtoSave.DFCDIETPRESC = CType(FindControl("txtDietPrescribed"), HtmlTextArea).Value.Trim
+            dtoSave.DFCDIETINTAKE = CType(FindControl("txtDietIntake"), HtmlTextArea).Value.Trim
             dtoSave.DfcSLNO = CType(FindControl("hiddfcslno"), HtmlInputHidden).Value.Trim()
             If obj.SaveDietFollowUp(dtoSave) = True Then
 
