@@ -7,6 +7,7 @@ set -e
 cd "$(dirname "$0")"
 root=$PWD
 page=http://127.0.0.1:8080/Dietary/DTAssessmentFollowupform.aspx
+postgres=$(ls /etc/postgresql | sort -V | tail -n 1)
 
 build() {
     mkdir -p src/CSS
@@ -21,7 +22,7 @@ admin_sql() {
 start() {
     build
     mkdir -p .run
-    pg_ctlcluster "$(ls /etc/postgresql | sort -V | tail -n 1)" main start 2>/dev/null || true
+    pg_ctlcluster "$postgres" main start 2>/dev/null || true
     [ "$(admin_sql "SELECT 1 FROM pg_roles WHERE rolname = 'dietary'")" = 1 ] || admin_sql "CREATE ROLE dietary LOGIN PASSWORD 'dietary'"
     [ "$(admin_sql "SELECT 1 FROM pg_database WHERE datname = 'dietary'")" = 1 ] || admin_sql "CREATE DATABASE dietary OWNER dietary"
     PGPASSWORD=dietary PGOPTIONS='-c client_min_messages=warning' psql -h localhost -U dietary -d dietary -q -f src/App_Data/DTAssessmentFollowup.sql
@@ -44,7 +45,7 @@ stop_host() {
 
 case "$1" in
     start) start ;;
-    stop) stop_host; pg_ctlcluster "$(ls /etc/postgresql | sort -V | tail -n 1)" main stop ;;
+    stop) stop_host; pg_ctlcluster "$postgres" main stop ;;
     test)
         start
         rc=0
