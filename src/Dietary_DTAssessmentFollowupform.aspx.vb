@@ -22,8 +22,7 @@ Partial Public Class Dietary_DTAssessmentFollowupform
         RunScript("scrolltbl();", False)
     End Sub
     Sub initializeRepeaterTable()
-        Dim DtEntries As New DataTable, DRows As DataRow
-        Dim Dt1 As New DataTable, DRow1 As DataRow
+        Dim DtEntries As New DataTable
 
         DtEntries.Columns.Add("Date")
         DtEntries.Columns.Add("DietPrescribed")
@@ -34,8 +33,7 @@ Partial Public Class Dietary_DTAssessmentFollowupform
 
     Private Sub LoadDietAssesmentDetails()
         Dim obj As New DTAssesmentFollowupBLL()
-        Dim dtoBLL As New DTAssessmentFollowupDto()
-        Dim DT As New DataTable
+        Dim DT As DataTable
         Dim Type As String
         Dim VisitNoIpNo As String
         If Request("IpNo") <> "" Then
@@ -149,7 +147,6 @@ Partial Public Class Dietary_DTAssessmentFollowupform
 
     Protected Sub btnCancel_ServerClick(sender As Object, e As EventArgs) Handles btnCancel.ServerClick
 
-        Dim DT = New DataTable()
         clear()
 
 
