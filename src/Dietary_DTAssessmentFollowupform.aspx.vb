@@ -82,7 +82,6 @@ Partial Public Class Dietary_DTAssessmentFollowupform
 
     End Sub
     Protected Sub btSave_Click(sender As Object, e As EventArgs) Handles btSave.Click
-        Dim datetime As DateTime
         Try
             If txtdatetime.Value = "" Then
                 _genFun.RunScript(Me, "ShowError('Warning','Date cannot be blank');", False)
@@ -113,19 +112,18 @@ Partial Public Class Dietary_DTAssessmentFollowupform
                 dtoSave.DoCode = Request("DoCode")
             End If
 
-            _genFun.ConvertToDate(CType(FindControl("txtdate"), HtmlInputText).Value.Trim(), dtoSave.DFDEDDATE, "dd/MM/yyyy")
-            dtoSave.DFNPROTREQ = CType(FindControl("txt_Proteinreqt"), HtmlInputText).Value.Trim()
-            dtoSave.DFNTEE = CType(FindControl("txt_TEE"), HtmlInputText).Value.Trim()
-            dtoSave.DFNHEIGHT = CType(FindControl("txtheight"), HtmlInputText).Value.Trim()
-            dtoSave.DFNWEIGHT = CType(FindControl("txtweight"), HtmlInputText).Value.Trim()
-            dtoSave.DFNBMI = CType(FindControl("txtBMI"), HtmlInputText).Value.Trim()
+            _genFun.ConvertToDate(txtdate.Value.Trim(), dtoSave.DFDEDDATE, "dd/MM/yyyy")
+            dtoSave.DFNPROTREQ = txt_Proteinreqt.Value.Trim()
+            dtoSave.DFNTEE = txt_TEE.Value.Trim()
+            dtoSave.DFNHEIGHT = txtHeight.Value.Trim()
+            dtoSave.DFNWEIGHT = txtweight.Value.Trim()
+            dtoSave.DFNBMI = txtBMI.Value.Trim()
 
 
-            _genFun.ConvertToDate(txtdatetime.Value.Trim(), datetime, "dd/MM/yyyy hh:mm tt")
-            dtoSave.DFDDATETIME = datetime
-            dtoSave.DFCDIETPRESC = CType(FindControl("txtDietPrescribed"), HtmlTextArea).Value.Trim
-            dtoSave.DFCDIETINTAKE = CType(FindControl("txtDietIntake"), HtmlTextArea).Value.Trim
-            dtoSave.DfcSLNO = CType(FindControl("hiddfcslno"), HtmlInputHidden).Value.Trim()
+            _genFun.ConvertToDate(txtdatetime.Value.Trim(), dtoSave.DFDDATETIME, "dd/MM/yyyy hh:mm tt")
+            dtoSave.DFCDIETPRESC = txtDietPrescribed.Value.Trim
+            dtoSave.DFCDIETINTAKE = txtDietIntake.Value.Trim
+            dtoSave.DfcSLNO = hiddfcslno.Value.Trim()
             If obj.SaveDietFollowUp(dtoSave) = True Then
 
                 RunScript("ShowSuccess();", False)
