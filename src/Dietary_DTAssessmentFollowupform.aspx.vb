@@ -32,7 +32,7 @@ Partial Public Class Dietary_DTAssessmentFollowupform
     End Sub
 
     Private Sub LoadDietAssesmentDetails()
-        Dim obj As New DTAssesmentFollowupBLL()
+        Dim followupBLL As New DTAssesmentFollowupBLL()
         Dim DT As DataTable
         Dim Type As String
         Dim VisitNoIpNo As String
@@ -43,7 +43,7 @@ Partial Public Class Dietary_DTAssessmentFollowupform
             Type = "OP"
             VisitNoIpNo = Request("VisitNo")
         End If
-        DT = obj.GetDietAssessmentFollowUp(Request("pt_no"), VisitNoIpNo, Request("DoCode"), Type)
+        DT = followupBLL.GetDietAssessmentFollowUp(Request("pt_no"), VisitNoIpNo, Request("DoCode"), Type)
         If DT.Rows.Count > 0 Then
             RptrDietEntryTable.DataSource = DT
             RptrDietEntryTable.DataBind()
@@ -94,7 +94,7 @@ Partial Public Class Dietary_DTAssessmentFollowupform
                 Exit Sub
             End If
 
-            Dim obj As New DTAssesmentFollowupBLL
+            Dim followupBLL As New DTAssesmentFollowupBLL
             Dim dtoSave As New DTAssessmentFollowupDto
 
             If Request("pt_no") <> "" Then
@@ -124,7 +124,7 @@ Partial Public Class Dietary_DTAssessmentFollowupform
             dtoSave.DFCDIETPRESC = txtDietPrescribed.Value.Trim
             dtoSave.DFCDIETINTAKE = txtDietIntake.Value.Trim
             dtoSave.DfcSLNO = hiddfcslno.Value.Trim()
-            If obj.SaveDietFollowUp(dtoSave) = True Then
+            If followupBLL.SaveDietFollowUp(dtoSave) = True Then
 
                 RunScript("ShowSuccess();", False)
                 btnPrint.Visible = True
